@@ -5,6 +5,13 @@ Imports System.Net
 
 Module Module1
 
+#Region "CONSTANTS"
+    ''' <summary>
+    ''' Outlook DASL filter matching items flagged as having attachments.
+    ''' </summary>
+    Public Const AttachmentExpression As String = "urn:schemas:httpmail:hasattachment = 1"
+#End Region
+
     Friend WxWebService As draritro.AxServicesInterface
     Friend myResults As UserControl1
     Friend MyResultsTaskPage As Microsoft.Office.Tools.CustomTaskPane
@@ -156,6 +163,10 @@ Module Module1
         ThisAddIn.IsLoggedIn = False
     End Sub
 
+    ''' <summary>
+    ''' EventLogLevel enumeration
+    ''' </summary>
+    ''' <remarks></remarks>
     Public Enum EventLogLevel
         Basic
         Standard
@@ -199,6 +210,59 @@ Module Module1
         End Try
     End Sub
 
+
+    ''' <summary>
+    ''' Reads the "Key:Value" lines of a settings file into the settings; start-up reads config.ini
+    ''' with it and Import the chosen file.
+    ''' </summary>
+    Friend Sub LoadSettings(ByVal path As String)
+        Dim sSettingsString As String
+        Dim strArray() As String
+        Dim strKey As String
+        Using oReader As New System.IO.StreamReader(path)
+            While Not oReader.EndOfStream
+                sSettingsString = oReader.ReadLine.Trim
+                ' Blank lines and lines starting with an apostrophe are comments.
+                If sSettingsString.Length > 0 AndAlso Not sSettingsString.StartsWith("'") Then
+                    strArray = sSettingsString.Split(New Char() {":"c}, 2)
+                    strKey = strArray(0).ToLower
+                    If strKey = "wxurl" Then
+                        WxURL = strArray(1)
+                    ElseIf strKey = "datasource" Then
+                        AxDatasource = strArray(1)
+                    ElseIf strKey = "username" Then
+                        AxUsername = strArray(1)
+                    ElseIf strKey = "password" Then
+                        ' The password is stored encrypted in the file and decrypted
+                        ' here with a fixed key.
+                        AxPassword = modEncryption.DecryptString(strArray(1), "ENCRYPTION_KEY_PLACEHOLDER")
+                    ElseIf strKey = "logginglevel" Then
+                        ' Parse throws on a malformed value. That aborts the import at
+                        ' this line: settings read before it are already assigned, and
+                        ' the screen is not refreshed.
+                        LoggingLevel = Integer.Parse(strArray(1))
+                    ElseIf strKey = "windowssecurity" Then
+                        UseWindowsSecurity = Boolean.Parse(strArray(1))
+                    ElseIf strKey = "allowautologin" Then
+                        AllowAutoLogin = Boolean.Parse(strArray(1))
+                    ElseIf strKey = "allowsavingpassword" Then
+                        AllowSavingPassword = Boolean.Parse(strArray(1))
+                    ElseIf strKey = "lastaxappname" Then
+                        LastAxAppName = strArray(1)
+                    ElseIf strKey = "documentviewmode" Then
+                        DocumentViewMode = Integer.Parse(strArray(1))
+                    ElseIf strKey = "enableauditing" Then
+                        EnableAuditing = Boolean.Parse(strArray(1))
+                    ElseIf strKey = "dosavepassword" Then
+                        DoSavePassword = Boolean.Parse(strArray(1))
+                    ElseIf strKey = "doautologin" Then
+                        DoAutoLogin = Boolean.Parse(strArray(1))
+                    End If
+
+                End If
+            End While
+        End Using
+    End Sub
 
     Public Function SaveSettings() As Boolean
         Try

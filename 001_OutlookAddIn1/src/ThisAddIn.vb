@@ -50,6 +50,44 @@ Partial Public Class ThisAddIn
 
 
     ''' <summary>
+    ''' Loads the settings, connects to the server, adds the add-in's menu to the explorer's menu bar
+    ''' and follows new inspectors and Outlook's quit.
+    ''' </summary>
+    Private Sub ThisAddIn_Startup(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Startup
+        LogItem("Starting Outlook Addin.", EventLogLevel.Debugging)
+        Dim settingsPath As String = My.Application.Info.DirectoryPath.TrimEnd(CChar("\")) & "\config.ini"
+        If System.IO.File.Exists(settingsPath) Then
+            Try
+                LoadSettings(settingsPath)
+            Catch ex As Exception
+                LogItem("Failed to load settings. Description = " & ex.Message, EventLogLevel.Standard)
+            End Try
+        End If
+        CleanupLogFiles()
+        _Licensing = New ImageMentorLicensing.LicensingClient("AxOutlookSearch-ImageMentor", 60, True)
+        ConnectToWX()
+        menuBar = Me.Application.ActiveExplorer().CommandBars.ActiveMenuBar
+        newMenuBar = CType(menuBar.Controls.Add(Microsoft.Office.Core.MsoControlType.msoControlPopup, Temporary:=True), Microsoft.Office.Core.CommandBarPopup)
+        newMenuBar.Caption = "ApplicationXtender"
+        buttonShowPanel = AddMenuButton("Search Panel", "im_showpanel")
+        buttonShowSettings = AddMenuButton("Settings", "im_showsettings")
+        buttonShowOptions = AddMenuButton("About", "im_showabout")
+        inspectors = Me.Application.Inspectors
+        AddHandler inspectors.NewInspector, AddressOf Inspectors_NewInspector
+        AddHandler CType(Me.Application, Microsoft.Office.Interop.Outlook.ApplicationEvents_11_Event).Quit, AddressOf Application_Quit
+        Timer1 = New System.Timers.Timer(1000)
+        Timer1.Start()
+    End Sub
+
+    Private Function AddMenuButton(ByVal caption As String, ByVal tag As String) As Microsoft.Office.Core.CommandBarButton
+        Dim button As Microsoft.Office.Core.CommandBarButton = CType(newMenuBar.Controls.Add(Microsoft.Office.Core.MsoControlType.msoControlButton, Temporary:=True), Microsoft.Office.Core.CommandBarButton)
+        button.Caption = caption
+        button.Tag = tag
+        AddHandler button.Click, AddressOf ButtonClick
+        Return button
+    End Function
+
+    ''' <summary>
     ''' SaveSettings can also run from Application_Quit; each run rewrites config.ini in full, so
     ''' the last run's values are what remain.
     ''' </summary>
@@ -110,25 +148,32 @@ Partial Public Class ThisAddIn
         MyResultsTaskPage.Visible = True
         myResults.Visible = True
         myResults.cmdDoSearch.Enabled = False
-        ' Applications are listed only with Windows security or an active login; otherwise the
-        ' login icon stays on key_go.
+        LoadApplicationList(myResults)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the server's applications in the panel and shows the logout icon. Applications are
+    ''' listed only with Windows security or an active login; otherwise the login icon stays on
+    ''' key_go.
+    ''' </summary>
+    Friend Sub LoadApplicationList(ByVal panel As UserControl1)
         If IsWindowsSecurity OrElse IsLoggedIn Then
             Dim o As Object
             Dim strTemp As String
             Dim i As Integer
             LogItem("   - Getting AX applications.", EventLogLevel.Debugging)
-            myResults.tbLogin.Image = My.Resources.key_delete
+            panel.tbLogin.Image = My.Resources.key_delete
             If EnableFullText Then
-                myResults.pnlFullText.Enabled = True
+                panel.pnlFullText.Enabled = True
             Else
-                myResults.pnlFullText.Enabled = False
+                panel.pnlFullText.Enabled = False
             End If
-            myResults.txtApp.Enabled = True
+            panel.txtApp.Enabled = True
             Try
                 ' Both lists are cleared together so the combo names and AppNamesToID stay in
                 ' step.
-                myResults.txtApp.Items.Clear()
-                myResults.AppNamesToID.Clear()
+                panel.txtApp.Items.Clear()
+                panel.AppNamesToID.Clear()
                 ' This empty instance only supplies the target type for FromXml.
                 o = New XtenderSolutions.Services.TransferObjects.AxApplicationArray
                 strTemp = WxWebService.GetApplicationList(WxSessionKey, AxDatasource)
@@ -138,10 +183,10 @@ Partial Public Class ThisAddIn
                 LogItem("   - " & xapp.Items.Count.ToString & " applications found", EventLogLevel.Debugging)
                 For i = 0 To xapp.Items.Count - 1
                     Dim xap As XtenderSolutions.Services.TransferObjects.AxApplication = CType(xapp.Items.Item(i), XtenderSolutions.Services.TransferObjects.AxApplication)
-                    myResults.txtApp.Items.Add(xap.Name)
+                    panel.txtApp.Items.Add(xap.Name)
                     ' Any exception here, including from these Adds, reaches the outer Catch and
                     ' resets IsLoggedIn.
-                    myResults.AppNamesToID.Add(xap.Name, CStr(xap.Id))
+                    panel.AppNamesToID.Add(xap.Name, CStr(xap.Id))
                     xap = Nothing
                 Next
                 xapp = Nothing
@@ -149,7 +194,7 @@ Partial Public Class ThisAddIn
                     ' A failure to reselect the last application is reported but keeps the list
                     ' already loaded.
                     Try
-                        myResults.txtApp.Text = LastAxAppName
+                        panel.txtApp.Text = LastAxAppName
                     Catch ex As Exception
                         MsgBox("Failed to reconnect to last application [" & LastAxAppName & "]. Description = " & ex.Message)
                     End Try
@@ -160,11 +205,11 @@ Partial Public Class ThisAddIn
                 IsLoggedIn = False
             End Try
         Else
-            myResults.tbLogin.Image = My.Resources.key_go
+            panel.tbLogin.Image = My.Resources.key_go
             If EnableFullText Then
-                myResults.pnlFullText.Enabled = True
+                panel.pnlFullText.Enabled = True
             Else
-                myResults.pnlFullText.Enabled = False
+                panel.pnlFullText.Enabled = False
             End If
         End If
     End Sub
