@@ -29,8 +29,14 @@ Public Class OutlookHost
 
     ''' <summary>Starts Outlook with the add-in whose assembly path is the first argument.</summary>
     Public Shared Sub Main(ByVal args() As String)
+        Dim path As String = IO.Path.GetFullPath(If(args.Length > 0, args(0), "OutlookAddIn1.dll"))
+        ' As the add-in runtime does, the add-in's own folder serves the assemblies it depends on.
+        AddHandler AppDomain.CurrentDomain.AssemblyResolve, Function(sender, e)
+                                                                 Dim dependency As String = IO.Path.Combine(IO.Path.GetDirectoryName(path), New AssemblyName(e.Name).Name & ".dll")
+                                                                 Return If(IO.File.Exists(dependency), Assembly.LoadFrom(dependency), Nothing)
+                                                             End Function
         Dim host As New OutlookHost
-        host.LoadAddIn(Assembly.LoadFrom(If(args.Length > 0, args(0), "OutlookAddIn1.dll")))
+        host.LoadAddIn(Assembly.LoadFrom(path))
         System.Windows.Forms.Application.Run(host.ExplorerWindow)
     End Sub
 
@@ -112,7 +118,6 @@ Public Class HostWindow
         Workspace.Controls.Add(Content)
         Controls.Add(Workspace)
         If isExplorer Then
-            Content.Controls.Add(New ListBox With {.Dock = DockStyle.Fill})
             Controls.Add(MenuBar)
             MainMenuStrip = MenuBar
         Else

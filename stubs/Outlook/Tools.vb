@@ -134,11 +134,13 @@ Namespace Microsoft.Office.Tools
         Public Event DockPositionChanged As EventHandler
         Public ReadOnly Property Control As UserControl
         Public ReadOnly Property Title As String
-        Friend ReadOnly Frame As New Panel With {.Width = 300, .Height = 200, .Visible = False}
+        Friend ReadOnly Frame As New Panel
         Private ReadOnly window As HostWindow
         Private floating As Form
         Private position As MsoCTPDockPosition = MsoCTPDockPosition.msoCTPDockPositionRight
         Private shown As Boolean
+        Private paneWidth As Integer = 300
+        Private paneHeight As Integer = 200
 
         Friend Sub New(ByVal control As UserControl, ByVal title As String, ByVal window As HostWindow)
             Me.Control = control
@@ -148,7 +150,9 @@ Namespace Microsoft.Office.Tools
             For Each value As MsoCTPDockPosition In [Enum].GetValues(GetType(MsoCTPDockPosition))
                 move.DropDownItems.Add(value.ToString.Substring(15), Nothing, Sub() DockPosition = value)
             Next
-            Dim bar As New ToolStrip(New ToolStripLabel(title), move) With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
+            Dim bar As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
+            bar.Items.Add(New ToolStripLabel(title))
+            bar.Items.Add(move)
             control.Dock = DockStyle.Fill
             Frame.Controls.Add(control)
             Frame.Controls.Add(bar)
@@ -178,51 +182,62 @@ Namespace Microsoft.Office.Tools
             End Get
             Set(ByVal value As Boolean)
                 shown = value
-                Outer.Visible = value
+                Place()
             End Set
         End Property
 
+        ''' <summary>The width when docked left or right or floating.</summary>
         Public Property Width As Integer
             Get
                 Return Outer.Width
             End Get
             Set(ByVal value As Integer)
-                Outer.Width = value
+                paneWidth = value
+                Place()
             End Set
         End Property
 
+        ''' <summary>The height when docked at the top or bottom or floating.</summary>
         Public Property Height As Integer
             Get
                 Return Outer.Height
             End Get
             Set(ByVal value As Integer)
-                Outer.Height = value
+                paneHeight = value
+                Place()
             End Set
         End Property
 
+        ''' <summary>
+        ''' Docks the pane on its side of the window's workspace, or floats it in a window of its own. A
+        ''' hidden docked pane is taken out of the workspace.
+        ''' </summary>
         Private Sub Place()
-            Dim size As Size = Outer.Size
             Dim oldFloating As Form = floating
+            Frame.Parent = Nothing
+            Frame.Dock = DockStyle.None
+            Frame.Size = New Size(paneWidth, paneHeight)
             If position = MsoCTPDockPosition.msoCTPDockPositionFloating Then
                 If floating Is Nothing Then
-                    floating = New Form With {.Text = Title, .Owner = window, .ShowInTaskbar = False, .FormBorderStyle = FormBorderStyle.SizableToolWindow, .Size = size}
+                    floating = New Form With {.Text = Title, .Owner = window, .ShowInTaskbar = False, .FormBorderStyle = FormBorderStyle.SizableToolWindow}
                     AddHandler floating.FormClosing, Sub(sender, e)
                                                          e.Cancel = True
                                                          Visible = False
                                                      End Sub
                 End If
                 Frame.Dock = DockStyle.Fill
+                floating.ClientSize = Frame.Size
                 floating.Controls.Add(Frame)
+                floating.Visible = shown
                 oldFloating = Nothing
             Else
-                Frame.Dock = {DockStyle.Left, DockStyle.Top, DockStyle.Right, DockStyle.Bottom}(position)
-                window.Workspace.Controls.Add(Frame)
-                window.Content.BringToFront()
                 floating = Nothing
+                Frame.Dock = {DockStyle.Left, DockStyle.Top, DockStyle.Right, DockStyle.Bottom}(position)
+                If shown Then
+                    window.Workspace.Controls.Add(Frame)
+                    window.Content.BringToFront()
+                End If
             End If
-            Frame.Visible = True
-            Outer.Size = size
-            Outer.Visible = shown
             If oldFloating IsNot Nothing Then oldFloating.Dispose()
         End Sub
 
