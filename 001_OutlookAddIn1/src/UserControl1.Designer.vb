@@ -30,6 +30,8 @@ Partial Class UserControl1
         Me.Label2 = New System.Windows.Forms.Label
         Me.txtFullText = New System.Windows.Forms.TextBox
         Me.cmdDoSearch = New System.Windows.Forms.Button
+        Me.pnlCriteria = New System.Windows.Forms.TableLayoutPanel
+        Me.lvResults = New System.Windows.Forms.ListView
         Me.ToolStrip1.SuspendLayout()
         Me.pnlFullText.SuspendLayout()
         Me.SuspendLayout()
@@ -106,24 +108,55 @@ Partial Class UserControl1
         '
         Me.cmdDoSearch.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cmdDoSearch.Enabled = False
-        Me.cmdDoSearch.Location = New System.Drawing.Point(222, 88)
+        Me.cmdDoSearch.Location = New System.Drawing.Point(222, 174)
         Me.cmdDoSearch.Name = "cmdDoSearch"
         Me.cmdDoSearch.Size = New System.Drawing.Size(75, 23)
         Me.cmdDoSearch.TabIndex = 4
         Me.cmdDoSearch.Text = "Search"
         Me.cmdDoSearch.UseVisualStyleBackColor = True
         '
+        'pnlCriteria
+        '
+        Me.pnlCriteria.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.pnlCriteria.AutoScroll = True
+        Me.pnlCriteria.ColumnCount = 3
+        Me.pnlCriteria.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 68.0!))
+        Me.pnlCriteria.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.pnlCriteria.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 30.0!))
+        Me.pnlCriteria.Location = New System.Drawing.Point(0, 84)
+        Me.pnlCriteria.Name = "pnlCriteria"
+        Me.pnlCriteria.Size = New System.Drawing.Size(300, 86)
+        Me.pnlCriteria.TabIndex = 5
+        '
+        'lvResults
+        '
+        Me.lvResults.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lvResults.FullRowSelect = True
+        Me.lvResults.HideSelection = False
+        Me.lvResults.Location = New System.Drawing.Point(3, 203)
+        Me.lvResults.MultiSelect = False
+        Me.lvResults.Name = "lvResults"
+        Me.lvResults.Size = New System.Drawing.Size(294, 94)
+        Me.lvResults.TabIndex = 6
+        Me.lvResults.UseCompatibleStateImageBehavior = False
+        Me.lvResults.View = System.Windows.Forms.View.Details
+        '
         'UserControl1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.lvResults)
+        Me.Controls.Add(Me.pnlCriteria)
         Me.Controls.Add(Me.cmdDoSearch)
         Me.Controls.Add(Me.pnlFullText)
         Me.Controls.Add(Me.txtApp)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Name = "UserControl1"
-        Me.Size = New System.Drawing.Size(300, 200)
+        Me.Size = New System.Drawing.Size(300, 300)
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()
         Me.pnlFullText.ResumeLayout(False)
@@ -140,5 +173,7 @@ Partial Class UserControl1
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents txtFullText As System.Windows.Forms.TextBox
     Friend WithEvents cmdDoSearch As System.Windows.Forms.Button
+    Friend WithEvents pnlCriteria As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lvResults As System.Windows.Forms.ListView
 
 End Class

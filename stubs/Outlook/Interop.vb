@@ -32,6 +32,10 @@ Namespace Microsoft.Office.Interop.Outlook
             Return Window
         End Function
 
+        Public Function ActiveInspector() As Inspector
+            Return TryCast(Window, Inspector)
+        End Function
+
         Friend Sub RaiseQuit()
             RaiseEvent Quit()
         End Sub
@@ -77,7 +81,7 @@ Namespace Microsoft.Office.Interop.Outlook
     End Class
 
     Public Class Attachments
-        Inherits ObjectModel.Collection(Of Attachment)
+        Inherits ComponentModel.BindingList(Of Attachment)
 
         Public Overloads Function Add(ByVal Source As Object) As Attachment
             Dim attachment As New Attachment(CStr(Source))

@@ -35,4 +35,54 @@ Namespace XtenderSolutions.Services.TransferObjects
         Public Items As New List(Of AxApplication)
     End Class
 
+    Public Enum AxFieldType
+        Text
+        Number
+        [Date]
+    End Enum
+
+    ''' <summary>An index field of an application.</summary>
+    Public Class AxField
+        Public Name As String
+        Public FieldType As AxFieldType
+    End Class
+
+    Public Class AxFieldArray
+        Public Items As New List(Of AxField)
+    End Class
+
+    Public Enum AxQueryOperator
+        Equal
+        GreaterThan
+        LessThan
+        Between
+    End Enum
+
+    ''' <summary>A criterion on one index field; Between uses Value and MaxValue.</summary>
+    Public Class AxQueryField
+        Public Name As String
+        Public [Operator] As AxQueryOperator
+        Public Value As String
+        Public MaxValue As String
+    End Class
+
+    Public Class AxQueryFieldArray
+        Public Items As New List(Of AxQueryField)
+    End Class
+
+    ''' <summary>A document found by a query: its id and its index values in field order.</summary>
+    Public Class AxDocument
+        Public Id As Integer
+        Public Values As New List(Of String)
+    End Class
+
+    Public Class AxDocumentArray
+        Public Items As New List(Of AxDocument)
+    End Class
+
+    Public Class AxFile
+        Public FileName As String
+        Public Data As Byte()
+    End Class
+
 End Namespace

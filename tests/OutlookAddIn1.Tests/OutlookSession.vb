@@ -14,7 +14,17 @@ Public Class OutlookSession
     ''' <summary>Where the add-in keeps config.ini and its logs.</summary>
     Public ReadOnly Folder As String = OutlookAddIn1.My.Application.Info.DirectoryPath
 
+    ''' <summary>Where the stand-in for the desktop's file opener (xdg-open) records what it opens.</summary>
+    Private ReadOnly openerRecord As String
+
     Public Sub New()
+        Dim opener As String = IO.Path.Combine(IO.Path.GetTempPath(), "outlook-tests-opener")
+        IO.Directory.CreateDirectory(opener)
+        openerRecord = IO.Path.Combine(opener, "opened")
+        IO.File.Delete(openerRecord)
+        IO.File.WriteAllText(IO.Path.Combine(opener, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & openerRecord & """" & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(opener, "xdg-open")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", opener & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
         Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
@@ -47,7 +57,8 @@ Public Class OutlookSession
 
     ''' <summary>
     ''' Runs work on the UI thread as the user's action and waits until it is done, answering each
-    ''' dialog it shows with the next of answers. A dialog beyond them is closed and fails the test.
+    ''' window it shows with the next of answers. A modal dialog beyond them is closed and fails the
+    ''' test.
     ''' </summary>
     Public Sub Run(ByVal work As Action, ByVal ParamArray answers() As Action(Of Form))
         Dim pending As New Queue(Of Action(Of Form))(answers)
@@ -55,7 +66,7 @@ Public Class OutlookSession
         Ui(Sub()
                Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
                AddHandler timer.Tick, Sub()
-                                          Dim dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(form) form.Modal AndAlso form.Visible)
+                                          Dim dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(form) form.Visible AndAlso Not TypeOf form Is HostWindow AndAlso (form.Modal OrElse pending.Count > 0))
                                           If dialog Is Nothing Then Return
                                           If pending.Count > 0 Then
                                               pending.Dequeue()(dialog)
@@ -92,6 +103,16 @@ Public Class OutlookSession
         ' Mono's message box keeps its text in the field msgbox_text.
         Dim text As Reflection.FieldInfo = dialog.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Return If(text Is Nothing, "", CStr(text.GetValue(dialog)))
+    End Function
+
+    ''' <summary>Whether the desktop was asked to open a file, waiting a few seconds for it.</summary>
+    Public Function WasOpened(ByVal path As String) As Boolean
+        Dim deadline As Date = Now.AddSeconds(5)
+        Do Until IO.File.Exists(openerRecord) AndAlso IO.File.ReadAllLines(openerRecord).Contains(path)
+            If Now > deadline Then Return False
+            Thread.Sleep(100)
+        Loop
+        Return True
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -41,6 +41,60 @@ Public Class OutlookTests
         Return login.txtDatasource.Items.Cast(Of String).ToArray
     End Function
 
+    ''' <summary>The explorer's panel, logged in as jsmith on Main, with an application chosen.</summary>
+    Private Function PanelWith(ByVal application As String) As UserControl1
+        Dim panel As UserControl1 = OpenPanel()
+        outlook.Ui(Sub()
+                       AxDatasource = "Main"
+                       AxUsername = "jsmith"
+                       AxPassword = "secret"
+                       CheckForLogin(False)
+                       Globals.ThisAddIn.LoadApplicationList(panel)
+                       panel.txtApp.Text = application
+                   End Sub)
+        Return panel
+    End Function
+
+    ''' <summary>Types values into the panel's criteria, in field order; the rest are left empty.</summary>
+    Private Sub Fill(ByVal panel As UserControl1, ByVal ParamArray values() As String)
+        outlook.Ui(Sub()
+                       Dim boxes As List(Of TextBox) = panel.pnlCriteria.Controls.OfType(Of TextBox).ToList
+                       For i As Integer = 0 To boxes.Count - 1
+                           boxes(i).Text = If(i < values.Length, values(i), "")
+                       Next
+                   End Sub)
+    End Sub
+
+    ''' <summary>Clicks Search and returns the ids of the listed documents, in their order.</summary>
+    Private Function Search(ByVal panel As UserControl1, ByVal ParamArray answers() As Action(Of Form)) As Integer()
+        outlook.Run(Sub() panel.cmdDoSearch.PerformClick(), answers)
+        Return Rows(panel)
+    End Function
+
+    Private Function Rows(ByVal panel As UserControl1) As Integer()
+        Return outlook.Ui(Function() panel.lvResults.Items.Cast(Of ListViewItem).Select(Function(row) CInt(row.Tag)).ToArray)
+    End Function
+
+    ''' <summary>Raises a protected event of a control as the user's mouse would.</summary>
+    Private Shared Sub Raise(ByVal control As Control, ByVal handler As String, ByVal e As EventArgs)
+        control.GetType.GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
+    ''' <summary>Double-clicks the row of a document.</summary>
+    Private Sub Open(ByVal panel As UserControl1, ByVal document As Integer, ByVal ParamArray answers() As Action(Of Form))
+        outlook.Run(Sub()
+                        panel.lvResults.Items.Cast(Of ListViewItem).Single(Function(row) CInt(row.Tag) = document).Selected = True
+                        Raise(panel.lvResults, "OnDoubleClick", EventArgs.Empty)
+                    End Sub, answers)
+    End Sub
+
+    ''' <summary>The temporary file a document is fetched into, removed beforehand.</summary>
+    Private Shared Function Fetched(ByVal name As String) As String
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), name)
+        IO.File.Delete(path)
+        Return path
+    End Function
+
     <Fact>
     Public Sub ExplorerShowsTheAddInMenu()
         Dim menu As ToolStripMenuItem = outlook.Ui(Function() Explorer.MenuBar.Items.OfType(Of ToolStripMenuItem).Single(Function(item) item.Text = "ApplicationXtender"))
@@ -97,6 +151,118 @@ Public Class OutlookTests
     End Sub
 
     <Fact>
+    Public Sub ChoosingAnApplicationListsItsFieldsAsCriteria()
+        Dim panel As UserControl1 = PanelWith("Contracts")
+        Assert.Equal({"Party", "Value", "Signed"}, outlook.Ui(Function() panel.pnlCriteria.Controls.OfType(Of Label).Select(Function(label) label.Text).ToArray))
+        Assert.Equal({"Party", "Value", "Signed"}, outlook.Ui(Function() panel.lvResults.Columns.Cast(Of ColumnHeader).Select(Function(column) column.Text).ToArray))
+        Assert.True(outlook.Ui(Function() panel.cmdDoSearch.Enabled))
+        Assert.Equal("Contracts", LastAxAppName)
+    End Sub
+
+    <Fact>
+    Public Sub SearchListsTheDocumentsThatMatchTheCriteria()
+        Dim panel As UserControl1 = PanelWith("Invoices")
+        Fill(panel)
+        Assert.Equal({101, 102, 103, 104, 105}, Search(panel))
+        Fill(panel, "acme")
+        Assert.Equal({101, 103}, Search(panel))
+
+        Dim message As String = Nothing
+        Fill(panel, "", "abc")
+        Assert.Equal({101, 103}, Search(panel, Sub(box) message = OutlookSession.Dismiss(box)))
+        Assert.Equal("Search failed. Description = [abc] is not a number for field [Amount].", message)
+    End Sub
+
+    <Fact>
+    Public Sub RangeCriteriaCompareAsTheFieldsType()
+        Dim panel As UserControl1 = PanelWith("Invoices")
+        Fill(panel)
+        Dim range As Func(Of Integer, Action(Of frmRangeSearch), Integer()) =
+            Function(field, answer)
+                Fill(panel)
+                outlook.Run(Sub() panel.pnlCriteria.Controls.OfType(Of Button).ElementAt(field).PerformClick(),
+                            Sub(dialog)
+                                answer(CType(dialog, frmRangeSearch))
+                                CType(dialog, frmRangeSearch).OK_Button.PerformClick()
+                            End Sub)
+                Return Search(panel)
+            End Function
+        Assert.Equal({101, 102, 104}, range(1, Sub(dialog)
+                                                    dialog.optBetween.Checked = True
+                                                    dialog.txtMin.Text = "50"
+                                                    dialog.txtMax.Text = "1500"
+                                                End Sub))
+        Assert.Equal({103, 105}, range(1, Sub(dialog)
+                                              dialog.optGreaterThan.Checked = True
+                                              dialog.txtMin.Text = "3000"
+                                          End Sub))
+        Assert.Equal({102, 105}, range(2, Sub(dialog)
+                                              dialog.optLessThan.Checked = True
+                                              dialog.txtMin.Text = "2024-01-01"
+                                          End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub ClickingAColumnSortsByItsFieldsType()
+        Dim panel As UserControl1 = PanelWith("Invoices")
+        Fill(panel)
+        Search(panel)
+        Dim sort As Func(Of Integer, Integer()) = Function(column)
+                                                      outlook.Ui(Sub() Raise(panel.lvResults, "OnColumnClick", New ColumnClickEventArgs(column)))
+                                                      Return Rows(panel)
+                                                  End Function
+        Assert.Equal({102, 104, 101, 105, 103}, sort(1))
+        Assert.Equal({103, 105, 101, 104, 102}, sort(1))
+        Assert.Equal({102, 105, 103, 104, 101}, sort(2))
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickOpensThePageFileOrTheRenderedPdf()
+        Dim panel As UserControl1 = PanelWith("Invoices")
+        Fill(panel)
+        Search(panel)
+        Dim page As String = Fetched("104.txt")
+        DocumentViewMode = 0
+        Open(panel, 104)
+        Assert.StartsWith("INVOICE 104", IO.File.ReadAllText(page))
+        Assert.True(outlook.WasOpened(page))
+
+        Dim pdf As String = Fetched("104.pdf")
+        DocumentViewMode = 1
+        Open(panel, 104)
+        Assert.StartsWith("%PDF", IO.File.ReadAllText(pdf))
+        Assert.Contains("(INVOICE 104)", IO.File.ReadAllText(pdf))
+        Assert.True(outlook.WasOpened(pdf))
+    End Sub
+
+    <Fact>
+    Public Sub CancelWhileRenderingDeliversNothing()
+        Dim panel As UserControl1 = PanelWith("Invoices")
+        Fill(panel)
+        Search(panel)
+        Dim pdf As String = Fetched("105.pdf")
+        DocumentViewMode = 1
+        Open(panel, 105, Sub(wait) CType(wait, frmPleaseWait).Button1.PerformClick())
+        Assert.False(IO.File.Exists(pdf))
+        Assert.False(outlook.WasOpened(pdf))
+    End Sub
+
+    <Fact>
+    Public Sub SessionEndsThirtySecondsAfterLoginAndASearchLogsInAgain()
+        Dim panel As UserControl1 = PanelWith("Invoices")
+        ThisAddIn.LoginTimestamp = Now.AddSeconds(-31)
+        Dim deadline As Date = Now.AddSeconds(5)
+        Do While ThisAddIn.IsLoggedIn AndAlso Now < deadline
+            Threading.Thread.Sleep(100)
+        Loop
+        Assert.False(ThisAddIn.IsLoggedIn)
+
+        Fill(panel)
+        Assert.Equal(5, Search(panel).Length)
+        Assert.True(ThisAddIn.IsLoggedIn)
+    End Sub
+
+    <Fact>
     Public Sub NewMailShowsTheRibbonWhoseFindOpensThePanelThere()
         outlook.Click(Explorer.MenuBar.Items, "File>New mail")
         Dim mail As HostWindow = outlook.Ui(Function() Application.OpenForms.OfType(Of HostWindow).Single(Function(window) window IsNot Explorer))
@@ -108,6 +274,23 @@ Public Class OutlookTests
 
         outlook.Ui(Sub() mail.Close())
         Assert.Empty(Globals.ThisAddIn.InspectorWrappers)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningFromAMailWindowsPanelAttachesTheFileToThatMail()
+        PanelWith("Invoices")
+        outlook.Click(Explorer.MenuBar.Items, "File>New mail")
+        Dim mail As HostWindow = outlook.Ui(Function() Application.OpenForms.OfType(Of HostWindow).Single(Function(window) window IsNot Explorer))
+        outlook.Click(mail.Ribbon.Items, "Find")
+        Dim panel As UserControl1 = PanelIn(mail)
+        Fill(panel)
+        Search(panel)
+        Dim page As String = Fetched("102.txt")
+        DocumentViewMode = 0
+        Open(panel, 102)
+        Assert.Equal({"102.txt"}, outlook.Ui(Function() mail.AttachmentList.Items.Cast(Of Microsoft.Office.Interop.Outlook.Attachment).Select(Function(attachment) attachment.FileName).ToArray))
+        Assert.False(outlook.WasOpened(page))
+        outlook.Ui(Sub() mail.Close())
     End Sub
 
     <Fact>

@@ -46,6 +46,42 @@ Namespace draritro
             Return CType(results(0), String)
         End Function
 
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/GetApplicationFields", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function GetApplicationFields(ByVal sessionKey As String, ByVal dataSource As String, ByVal applicationId As Integer) As String
+            Dim results() As Object = Me.Invoke("GetApplicationFields", New Object() {sessionKey, dataSource, applicationId})
+            Return CType(results(0), String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/QueryDocuments", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function QueryDocuments(ByVal sessionKey As String, ByVal dataSource As String, ByVal applicationId As Integer, ByVal query As String) As String
+            Dim results() As Object = Me.Invoke("QueryDocuments", New Object() {sessionKey, dataSource, applicationId, query})
+            Return CType(results(0), String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/GetImageFile", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function GetImageFile(ByVal sessionKey As String, ByVal dataSource As String, ByVal applicationId As Integer, ByVal documentId As Integer, ByVal pageNumber As Integer) As String
+            Dim results() As Object = Me.Invoke("GetImageFile", New Object() {sessionKey, dataSource, applicationId, documentId, pageNumber})
+            Return CType(results(0), String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/RenderPageVersion", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function RenderPageVersion(ByVal sessionKey As String, ByVal dataSource As String, ByVal applicationId As Integer, ByVal documentId As Integer, ByVal pageNumber As Integer) As String
+            Dim results() As Object = Me.Invoke("RenderPageVersion", New Object() {sessionKey, dataSource, applicationId, documentId, pageNumber})
+            Return CType(results(0), String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/GetRenderingStatus", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function GetRenderingStatus(ByVal sessionKey As String, ByVal jobId As String) As String
+            Dim results() As Object = Me.Invoke("GetRenderingStatus", New Object() {sessionKey, jobId})
+            Return CType(results(0), String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/GetRenderImageStream", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
+        Public Function GetRenderImageStream(ByVal sessionKey As String, ByVal jobId As String) As String
+            Dim results() As Object = Me.Invoke("GetRenderImageStream", New Object() {sessionKey, jobId})
+            Return CType(results(0), String)
+        End Function
+
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/Logout", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Sub Logout(ByVal sessionKey As String)
             Me.Invoke("Logout", New Object() {sessionKey})
