@@ -257,6 +257,13 @@ Module Module1
                         DoSavePassword = Boolean.Parse(strArray(1))
                     ElseIf strKey = "doautologin" Then
                         DoAutoLogin = Boolean.Parse(strArray(1))
+                    ElseIf strKey = "lastdocposition" Then
+                        ' Written by name, as SaveSettings writes it.
+                        LastDocPosition = CType([Enum].Parse(GetType(Microsoft.Office.Core.MsoCTPDockPosition), strArray(1)), Microsoft.Office.Core.MsoCTPDockPosition)
+                    ElseIf strKey = "lastdocwidth" Then
+                        LastDocWidth = Integer.Parse(strArray(1))
+                    ElseIf strKey = "lastdocheight" Then
+                        LastDocHeight = Integer.Parse(strArray(1))
                     End If
 
                 End If

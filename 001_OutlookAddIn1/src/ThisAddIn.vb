@@ -240,7 +240,7 @@ Partial Public Class ThisAddIn
                 settingsfile.WriteLine("Username:" & AxUsername)
                 ' Without either option the Password line is left out of the file entirely.
                 If AllowSavingPassword Or DoAutoLogin Then
-                    settingsfile.WriteLine("Password:" & EncryptString(AxPassword, "PASSPHRASE_PLACEHOLDER"))
+                    settingsfile.WriteLine("Password:" & EncryptString(AxPassword, "ENCRYPTION_KEY_PLACEHOLDER"))
                 End If
                 settingsfile.Flush()
                 settingsfile.Close()
@@ -286,7 +286,8 @@ Partial Public Class ThisAddIn
                     End Select
                     If frmSettings.ShowDialog = DialogResult.OK Then
                         WxURL = frmSettings.txtWxUrl.Text
-                        AxDatasource = frmSettings.txtAutoLogin_Datasource.Text
+                        ' The data source list is filled only by Test; without it the data source stays.
+                        If frmSettings.txtAutoLogin_Datasource.Items.Count > 0 Then AxDatasource = frmSettings.txtAutoLogin_Datasource.Text
                         AxPassword = frmSettings.txtAutoLogin_Password.Text
                         AxUsername = frmSettings.txtAutoLogin_Username.Text
                         AllowSavingPassword = frmSettings.optAllowSavingLogin.Checked
@@ -318,7 +319,7 @@ Partial Public Class ThisAddIn
                                 settingsfile.WriteLine("WindowsSecurity:" & UseWindowsSecurity.ToString)
                                 settingsfile.WriteLine("Username:" & AxUsername)
                                 If AllowSavingPassword Or DoAutoLogin Then
-                                    settingsfile.WriteLine("Password:" & EncryptString(AxPassword, "PASSPHRASE_PLACEHOLDER"))
+                                    settingsfile.WriteLine("Password:" & EncryptString(AxPassword, "ENCRYPTION_KEY_PLACEHOLDER"))
                                 End If
                                 settingsfile.Flush()
                                 settingsfile.Close()

@@ -139,8 +139,8 @@ Namespace Microsoft.Office.Tools
         Private floating As Form
         Private position As MsoCTPDockPosition = MsoCTPDockPosition.msoCTPDockPositionRight
         Private shown As Boolean
-        Private paneWidth As Integer = 300
-        Private paneHeight As Integer = 200
+        Private paneWidth As Integer = 320
+        Private paneHeight As Integer = 360
 
         Friend Sub New(ByVal control As UserControl, ByVal title As String, ByVal window As HostWindow)
             Me.Control = control
@@ -148,7 +148,7 @@ Namespace Microsoft.Office.Tools
             Me.window = window
             Dim move As New ToolStripDropDownButton("Move")
             For Each value As MsoCTPDockPosition In [Enum].GetValues(GetType(MsoCTPDockPosition))
-                move.DropDownItems.Add(value.ToString.Substring(15), Nothing, Sub() DockPosition = value)
+                move.DropDownItems.Add(value.ToString.Substring(18), Nothing, Sub() DockPosition = value)
             Next
             Dim bar As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
             bar.Items.Add(New ToolStripLabel(title))

@@ -62,23 +62,35 @@ Public Class OutlookSession
     ''' </summary>
     Public Sub Run(ByVal work As Action, ByVal ParamArray answers() As Action(Of Form))
         Dim pending As New Queue(Of Action(Of Form))(answers)
+        Dim handled As New HashSet(Of Form)
         Dim unexpected As String = Nothing
+        Dim finished As Boolean = False
+        ' Mono does not tick a timer again while its Tick runs, and an answer that clicks a button
+        ' opening another dialog is still running then: so each tick first starts the next poll.
+        Dim poll As Action = Nothing
+        poll = Sub()
+                   Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+                   AddHandler timer.Tick, Sub()
+                                              timer.Dispose()
+                                              If finished Then Return
+                                              poll()
+                                              Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(form) form.Visible AndAlso Not TypeOf form Is HostWindow AndAlso Not handled.Contains(form) AndAlso (form.Modal OrElse pending.Count > 0))
+                                              If dialog Is Nothing Then Return
+                                              handled.Add(dialog)
+                                              If pending.Count > 0 Then
+                                                  pending.Dequeue()(dialog)
+                                              Else
+                                                  unexpected = dialog.Text & ": " & Dismiss(dialog)
+                                              End If
+                                          End Sub
+                   timer.Start()
+               End Sub
         Ui(Sub()
-               Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
-               AddHandler timer.Tick, Sub()
-                                          Dim dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(form) form.Visible AndAlso Not TypeOf form Is HostWindow AndAlso (form.Modal OrElse pending.Count > 0))
-                                          If dialog Is Nothing Then Return
-                                          If pending.Count > 0 Then
-                                              pending.Dequeue()(dialog)
-                                          Else
-                                              unexpected = dialog.Text & ": " & Dismiss(dialog)
-                                          End If
-                                      End Sub
-               timer.Start()
+               poll()
                Try
                    work()
                Finally
-                   timer.Dispose()
+                   finished = True
                End Try
            End Sub)
         If unexpected IsNot Nothing Then Throw New XunitException("Unexpected dialog " & unexpected)
@@ -95,6 +107,12 @@ Public Class OutlookSession
                 Next
                 item.PerformClick()
             End Sub, answers)
+    End Sub
+
+    ''' <summary>Answers an open or save file dialog with a path.</summary>
+    Public Shared Sub ChooseFile(ByVal dialog As Form, ByVal path As String)
+        dialog.Controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown AndAlso box.Text = "").Text = path
+        dialog.Controls.OfType(Of Button).First(Function(button) button.Text = "Open" OrElse button.Text = "Save").PerformClick()
     End Sub
 
     ''' <summary>Closes a dialog and returns its message, where it is a message box.</summary>

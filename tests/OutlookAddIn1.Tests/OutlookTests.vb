@@ -293,6 +293,148 @@ Public Class OutlookTests
         outlook.Ui(Sub() mail.Close())
     End Sub
 
+    Private ReadOnly Property ConfigFile As String
+        Get
+            Return IO.Path.Combine(outlook.Folder, "config.ini")
+        End Get
+    End Property
+
+    ''' <summary>Opens Settings and answers it; further answers go to the dialogs its buttons open.</summary>
+    Private Sub Settings(ByVal answer As Action(Of frmOptions), ByVal ParamArray more() As Action(Of Form))
+        Dim answers As New List(Of Action(Of Form)) From {Sub(dialog) answer(CType(dialog, frmOptions))}
+        answers.AddRange(more)
+        outlook.Click(Explorer.MenuBar.Items, "ApplicationXtender>Settings", answers.ToArray)
+    End Sub
+
+    ''' <summary>The panel of a new mail window's Find, and the window, as ShowSearchPanel leaves them.</summary>
+    Private Function MailPanel(ByRef mail As HostWindow) As UserControl1
+        outlook.Click(Explorer.MenuBar.Items, "File>New mail")
+        Dim window As HostWindow = outlook.Ui(Function() Application.OpenForms.OfType(Of HostWindow).Single(Function(form) form IsNot Explorer))
+        outlook.Click(window.Ribbon.Items, "Find")
+        mail = window
+        Return PanelIn(window)
+    End Function
+
+    <Fact>
+    Public Sub SettingsTestListsTheServersDataSourcesOrTheFailure()
+        Dim sources As String() = Nothing
+        Dim messages As New List(Of String)
+        Settings(Sub(options)
+                     options.txtWxUrl.Text = outlook.Url
+                     options.cmdTestUrl.PerformClick()
+                     sources = options.txtAutoLogin_Datasource.Items.Cast(Of String).ToArray
+                     options.txtWxUrl.Text = "http://localhost:1/appxtender/axservicesinterface.asmx"
+                     options.cmdTestUrl.PerformClick()
+                     options.Cancel_Button.PerformClick()
+                 End Sub, Sub(box) messages.Add(OutlookSession.Dismiss(box)), Sub(box) messages.Add(OutlookSession.Dismiss(box)))
+        Assert.Equal({"Main", "Archive"}, sources)
+        Assert.Equal("Test was successful.", messages(0))
+        Assert.StartsWith("Failed to connect to AppXtender Server. Description = ", messages(1))
+    End Sub
+
+    <Fact>
+    Public Sub SavedLoginComesBackFromConfigAndOpeningThePanelLogsIn()
+        Dim saved As String = Nothing
+        Settings(Sub(options)
+                     options.txtWxUrl.Text = outlook.Url
+                     options.cmdTestUrl.PerformClick()
+                     options.txtAutoLogin_Datasource.Text = "Main"
+                     options.optAllowSavingLogin.Checked = True
+                     options.optAutoLogin.Checked = True
+                     options.txtAutoLogin_Username.Text = "jsmith"
+                     options.txtAutoLogin_Password.Text = "secret"
+                     options.OK_Button.PerformClick()
+                 End Sub, Sub(box) OutlookSession.Dismiss(box), Sub(box) saved = OutlookSession.Dismiss(box))
+        Assert.Equal("Settings where saved successfully.", saved)
+
+        ' As at the next start: logged out, and the settings read from config.ini.
+        outlook.Ui(Sub()
+                       Logout()
+                       AxDatasource = ""
+                       AxUsername = ""
+                       AxPassword = ""
+                       AllowAutoLogin = False
+                       LoadSettings(ConfigFile)
+                   End Sub)
+        Assert.Equal("secret", AxPassword)
+        Dim mail As HostWindow = Nothing
+        Dim panel As UserControl1 = MailPanel(mail)
+        Assert.True(ThisAddIn.IsLoggedIn)
+        Assert.Equal({"Invoices", "Contracts"}, ApplicationsIn(panel))
+        outlook.Ui(Sub() mail.Close())
+    End Sub
+
+    <Fact>
+    Public Sub MovedPaneComesBackFromConfigOnItsSide()
+        Dim panel As UserControl1 = OpenPanel()
+        outlook.Click(outlook.Ui(Function() panel.Parent.Controls.OfType(Of ToolStrip).Single.Items), "Move>Left")
+        outlook.Ui(Sub()
+                       SaveSettings()
+                       LastDocPosition = Microsoft.Office.Core.MsoCTPDockPosition.msoCTPDockPositionBottom
+                       LoadSettings(ConfigFile)
+                   End Sub)
+        Assert.Equal(Microsoft.Office.Core.MsoCTPDockPosition.msoCTPDockPositionLeft, LastDocPosition)
+        Dim mail As HostWindow = Nothing
+        Dim mailPanel As UserControl1 = Me.MailPanel(mail)
+        Assert.Equal(DockStyle.Left, outlook.Ui(Function() mailPanel.Parent.Dock))
+        outlook.Ui(Sub() mail.Close())
+    End Sub
+
+    <Fact>
+    Public Sub ImportReadsASettingsFileIntoTheDialog()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "outlook-tests.imoac")
+        IO.File.WriteAllLines(file, {"WxURL:" & outlook.Url, "DataSource:Archive", "Username:archivist", "LoggingLevel:1", "DocumentViewMode:1"})
+        Dim shown As String() = Nothing
+        Settings(Sub(options)
+                     options.cmdImport.PerformClick()
+                     shown = {options.txtWxUrl.Text, options.txtAutoLogin_Username.Text, options.optOpenAsPDF.Checked.ToString}
+                     options.Cancel_Button.PerformClick()
+                 End Sub, Sub(dialog) OutlookSession.ChooseFile(dialog, file))
+        Assert.Equal({outlook.Url, "archivist", "True"}, shown)
+        Assert.Equal("Archive", AxDatasource)
+
+        IO.File.WriteAllLines(file, {"WxURL:" & outlook.Url, "LoggingLevel:high"})
+        Dim message As String = Nothing
+        Settings(Sub(options)
+                     options.cmdImport.PerformClick()
+                     options.Cancel_Button.PerformClick()
+                 End Sub, Sub(dialog) OutlookSession.ChooseFile(dialog, file), Sub(box) message = OutlookSession.Dismiss(box))
+        Assert.StartsWith("Failed to import settings. Error = ", message)
+    End Sub
+
+    <Fact>
+    Public Sub ExportCopiesTheSavedSettingsOrAsksForASaveFirst()
+        IO.File.Delete(ConfigFile)
+        Dim message As String = Nothing
+        Dim exportEnabled As Boolean = True
+        Settings(Sub(options)
+                     options.cmdExport.PerformClick()
+                     exportEnabled = options.cmdExport.Enabled
+                     options.Cancel_Button.PerformClick()
+                 End Sub, Sub(box) message = OutlookSession.Dismiss(box))
+        Assert.Equal("You must save your settings before you can export them.", message)
+        Assert.False(exportEnabled)
+
+        outlook.Ui(Sub() SaveSettings())
+        Dim target As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".imoac")
+        Settings(Sub(options)
+                     options.cmdExport.PerformClick()
+                     options.Cancel_Button.PerformClick()
+                 End Sub, Sub(dialog) OutlookSession.ChooseFile(dialog, target), Sub(box) message = OutlookSession.Dismiss(box))
+        Assert.Equal("A copy of the configuration has been exported.", message)
+        Assert.Equal(IO.File.ReadAllText(ConfigFile), IO.File.ReadAllText(target))
+    End Sub
+
+    <Fact>
+    Public Sub LicensingShowsTheLicensingDialog()
+        Dim message As String = Nothing
+        Settings(Sub(options)
+                     options.cmdLicensing.PerformClick()
+                     options.Cancel_Button.PerformClick()
+                 End Sub, Sub(box) message = OutlookSession.Dismiss(box))
+        Assert.Equal("No licence server answered.", message)
+    End Sub
+
     <Fact>
     Public Sub ClosingTheExplorerSavesTheSettingsAndLogsOut()
         Dim key As String = outlook.Ui(Function()
