@@ -32,6 +32,7 @@ Public Module modMain
                     End If
 
                 Next
+                lic.ConnectToServer(sExternalIP, iPort, sKey)
                 System.Environment.ExitCode = 0
             ElseIf cmds.Count > 1 Then
                 Dim sHelp As String = "This tool will allow you to connect the ""ApplicationXtender Outlook Search Plugin"" licensing to an Image Mentor License Server." & vbNewLine & vbNewLine

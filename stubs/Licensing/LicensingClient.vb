@@ -28,6 +28,17 @@ Namespace ImageMentorLicensing
             IO.File.AppendAllText(recordPath, name & vbTab & count & vbTab & expires.ToString("o") & Environment.NewLine)
         End Sub
 
+        ''' <summary>
+        ''' Connects this product's licensing to the licence server at server:port with its passkey. The
+        ''' stand-in reaches for the server, but no licence server answers it, so it always refuses.
+        ''' </summary>
+        Public Sub ConnectToServer(ByVal server As String, ByVal port As String, ByVal key As String)
+            Using client As New Net.Sockets.TcpClient
+                client.Connect(server, Integer.Parse(port))
+            End Using
+            Throw New InvalidOperationException("No licence server answered at " & server & ":" & port & ".")
+        End Sub
+
         Public Sub ShowLicenseDialog()
             Refuse()
         End Sub
