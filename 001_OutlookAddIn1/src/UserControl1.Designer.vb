@@ -108,7 +108,7 @@ Partial Class UserControl1
         '
         Me.cmdDoSearch.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cmdDoSearch.Enabled = False
-        Me.cmdDoSearch.Location = New System.Drawing.Point(222, 174)
+        Me.cmdDoSearch.Location = New System.Drawing.Point(222, 184)
         Me.cmdDoSearch.Name = "cmdDoSearch"
         Me.cmdDoSearch.Size = New System.Drawing.Size(75, 23)
         Me.cmdDoSearch.TabIndex = 4
@@ -121,12 +121,12 @@ Partial Class UserControl1
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.pnlCriteria.AutoScroll = True
         Me.pnlCriteria.ColumnCount = 3
-        Me.pnlCriteria.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 68.0!))
+        Me.pnlCriteria.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 80.0!))
         Me.pnlCriteria.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.pnlCriteria.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 30.0!))
+        Me.pnlCriteria.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 34.0!))
         Me.pnlCriteria.Location = New System.Drawing.Point(0, 84)
         Me.pnlCriteria.Name = "pnlCriteria"
-        Me.pnlCriteria.Size = New System.Drawing.Size(300, 86)
+        Me.pnlCriteria.Size = New System.Drawing.Size(300, 96)
         Me.pnlCriteria.TabIndex = 5
         '
         'lvResults
@@ -136,10 +136,10 @@ Partial Class UserControl1
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.lvResults.FullRowSelect = True
         Me.lvResults.HideSelection = False
-        Me.lvResults.Location = New System.Drawing.Point(3, 203)
+        Me.lvResults.Location = New System.Drawing.Point(3, 213)
         Me.lvResults.MultiSelect = False
         Me.lvResults.Name = "lvResults"
-        Me.lvResults.Size = New System.Drawing.Size(294, 94)
+        Me.lvResults.Size = New System.Drawing.Size(294, 84)
         Me.lvResults.TabIndex = 6
         Me.lvResults.UseCompatibleStateImageBehavior = False
         Me.lvResults.View = System.Windows.Forms.View.Details

@@ -75,7 +75,7 @@ Public Class UserControl1
             sortColumn = -1
             For Each field In fields
                 Dim criterion As New TextBox With {.Tag = field, .Dock = DockStyle.Fill}
-                Dim range As New Button With {.Text = "...", .Tag = criterion, .Size = New Size(24, 20)}
+                Dim range As New Button With {.Text = "...", .Tag = criterion, .Size = New Size(28, 22)}
                 AddHandler range.Click, AddressOf cmdRange_Click
                 pnlCriteria.Controls.Add(New Label With {.Text = field.Name, .AutoSize = True, .Anchor = AnchorStyles.Left})
                 pnlCriteria.Controls.Add(criterion)
