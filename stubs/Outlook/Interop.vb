@@ -90,14 +90,12 @@ Namespace Microsoft.Office.Interop.Outlook
         End Function
     End Class
 
-    ''' <summary>A file attached to a mail: a copy of its content, taken when it is attached.</summary>
+    ''' <summary>A file attached to a mail.</summary>
     Public Class Attachment
         Public ReadOnly Property FileName As String
-        Friend ReadOnly Content As Byte()
 
         Friend Sub New(ByVal path As String)
             FileName = IO.Path.GetFileName(path)
-            Content = IO.File.ReadAllBytes(path)
         End Sub
     End Class
 

@@ -132,7 +132,6 @@ Namespace Microsoft.Office.Tools
     ''' </summary>
     Public Class CustomTaskPane
         Public Event DockPositionChanged As EventHandler
-        Public ReadOnly Property Control As UserControl
         Public ReadOnly Property Title As String
         Friend ReadOnly Frame As New Panel
         Private ReadOnly window As HostWindow
@@ -143,7 +142,6 @@ Namespace Microsoft.Office.Tools
         Private paneHeight As Integer = 360
 
         Friend Sub New(ByVal control As UserControl, ByVal title As String, ByVal window As HostWindow)
-            Me.Control = control
             Me.Title = title
             Me.window = window
             Dim move As New ToolStripDropDownButton("Move")
