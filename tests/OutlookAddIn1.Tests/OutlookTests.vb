@@ -438,6 +438,7 @@ Public Class OutlookTests
     <Fact>
     Public Sub ClosingTheExplorerSavesTheSettingsAndLogsOut()
         Dim key As String = outlook.Ui(Function()
+                                           Logout()
                                            AxDatasource = "Main"
                                            AxUsername = "jsmith"
                                            AxPassword = "secret"
