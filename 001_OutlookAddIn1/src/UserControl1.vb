@@ -123,9 +123,10 @@ Public Class UserControl1
                 criterion.Operator = AxQueryOperator.LessThan
                 criterion.Value = text.Substring(1).Trim
             ElseIf text.Contains("..") Then
+                Dim bounds() As String = text.Split(New String() {".."}, 2, StringSplitOptions.None)
                 criterion.Operator = AxQueryOperator.Between
-                criterion.Value = text.Substring(0, text.IndexOf("..")).Trim
-                criterion.MaxValue = text.Substring(text.IndexOf("..") + 2).Trim
+                criterion.Value = bounds(0).Trim
+                criterion.MaxValue = bounds(1).Trim
             End If
             query.Items.Add(criterion)
         Next

@@ -181,14 +181,15 @@ Public Class DocumentServer
         Dim value As IComparable = Parse(field, criterion.Value)
         Dim maxValue As IComparable = If(criterion.Operator = AxQueryOperator.Between, Parse(field, criterion.MaxValue), Nothing)
         Return Function(document)
-                   Dim compared As Integer = Parse(field, document.<value>(index).Value).CompareTo(value)
+                   Dim documentValue As IComparable = Parse(field, document.<value>(index).Value)
+                   Dim compared As Integer = documentValue.CompareTo(value)
                    Select Case criterion.Operator
                        Case AxQueryOperator.GreaterThan
                            Return compared > 0
                        Case AxQueryOperator.LessThan
                            Return compared < 0
                        Case AxQueryOperator.Between
-                           Return compared >= 0 AndAlso Parse(field, document.<value>(index).Value).CompareTo(maxValue) <= 0
+                           Return compared >= 0 AndAlso documentValue.CompareTo(maxValue) <= 0
                        Case Else
                            Return compared = 0
                    End Select
