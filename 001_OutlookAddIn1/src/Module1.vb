@@ -49,6 +49,7 @@ Module Module1
                         Dim License As String = WxWebService.GetLicenseInfo(Login, AxDatasource)
                         ThisAddIn.WxSessionKey = Login
                         IsWindowsSecurity = True
+                        ThisAddIn.LoginTimestamp = Now
                         ThisAddIn.IsLoggedIn = True
                     End If
                 Else
@@ -67,6 +68,7 @@ Module Module1
                             Dim License As String = WxWebService.GetLicenseInfo(Login, AxDatasource)
                             ThisAddIn.WxSessionKey = Login
                             IsWindowsSecurity = True
+                            ThisAddIn.LoginTimestamp = Now
                             ThisAddIn.IsLoggedIn = True
                         End If
                     Catch ex As Exception

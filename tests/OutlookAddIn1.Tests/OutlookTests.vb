@@ -263,6 +263,29 @@ Public Class OutlookTests
     End Sub
 
     <Fact>
+    Public Sub WindowsLoginAtStartUpOutlivesTheFirstTimerTick()
+        ' As at start-up with Windows security in config.ini: no login time yet, no service.
+        outlook.Ui(Sub()
+                       Logout()
+                       ThisAddIn.LoginTimestamp = Nothing
+                       AxDatasource = "Archive"
+                       UseWindowsSecurity = True
+                       WxWebService = Nothing
+                       ConnectToWX()
+                   End Sub)
+        Threading.Thread.Sleep(1500)
+        Assert.True(ThisAddIn.IsLoggedIn)
+        Dim mail As HostWindow = Nothing
+        Assert.Equal({"Letters"}, ApplicationsIn(MailPanel(mail)))
+        outlook.Ui(Sub()
+                       mail.Close()
+                       Logout()
+                       UseWindowsSecurity = False
+                       IsWindowsSecurity = False
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub NewMailShowsTheRibbonWhoseFindOpensThePanelThere()
         outlook.Click(Explorer.MenuBar.Items, "File>New mail")
         Dim mail As HostWindow = outlook.Ui(Function() Application.OpenForms.OfType(Of HostWindow).Single(Function(window) window IsNot Explorer))
