@@ -269,8 +269,8 @@ Partial Public Class ThisAddIn
                     frmSettings.optAllowSavingLogin.Checked = AllowSavingPassword
                     frmSettings.optAutoLogin.Checked = AllowAutoLogin
                     frmSettings.optEnableAuditing.Checked = EnableAuditing
-                    ' Only the Debugging level checks the box, and the dialog never writes
-                    ' LoggingLevel back.
+                    frmSettings.optForceWindowsLogin.Checked = UseWindowsSecurity
+                    ' Only the Debugging level checks the box; OK writes Debugging or Standard back.
                     If LoggingLevel = EventLogLevel.Debugging Then
                         frmSettings.optDebugLogging.Checked = True
                     Else
@@ -293,6 +293,12 @@ Partial Public Class ThisAddIn
                         AllowSavingPassword = frmSettings.optAllowSavingLogin.Checked
                         AllowAutoLogin = frmSettings.optAutoLogin.Checked
                         EnableAuditing = frmSettings.optEnableAuditing.Checked
+                        UseWindowsSecurity = frmSettings.optForceWindowsLogin.Checked
+                        If frmSettings.optDebugLogging.Checked Then
+                            LoggingLevel = EventLogLevel.Debugging
+                        Else
+                            LoggingLevel = EventLogLevel.Standard
+                        End If
                         ' If neither option is checked, DocumentViewMode keeps its previous value.
                         If frmSettings.optUseWxViewer.Checked Then
                             DocumentViewMode = 0

@@ -459,6 +459,22 @@ Public Class OutlookTests
     End Sub
 
     <Fact>
+    Public Sub SettingsOkSavesVerboseLoggingAndForceWindowsLogin()
+        Settings(Sub(options)
+                     options.optDebugLogging.Checked = True
+                     options.optForceWindowsLogin.Checked = True
+                     options.OK_Button.PerformClick()
+                 End Sub, Sub(box) OutlookSession.Dismiss(box))
+        Dim saved As String() = IO.File.ReadAllLines(ConfigFile)
+        outlook.Ui(Sub()
+                       UseWindowsSecurity = False
+                       LoggingLevel = EventLogLevel.Standard
+                   End Sub)
+        Assert.Contains("LoggingLevel:2", saved)
+        Assert.Contains("WindowsSecurity:True", saved)
+    End Sub
+
+    <Fact>
     Public Sub ClosingTheExplorerSavesTheSettingsAndLogsOut()
         Dim key As String = outlook.Ui(Function()
                                            Logout()
