@@ -49,14 +49,15 @@ Class ListViewComparer
 
         ' Compare as numbers.
         If NumericFields(m_ColumnNumber) Then
-            ' Double.Parse has no fallback, so every cell in a numeric column, including an empty
-            ' one from a missing subitem, must parse as a number.
+            ' A cell that doesn't parse as a number, such as an empty one from a missing subitem or
+            ' a formatted one, compares by the digits GetValue keeps.
+            Dim number_x, number_y As Double
+            If Not Double.TryParse(string_x, number_x) Then number_x = GetValue(string_x)
+            If Not Double.TryParse(string_y, number_y) Then number_y = GetValue(string_y)
             If m_SortOrder = SortOrder.Ascending Then
-                Return Double.Parse(string_x).CompareTo( _
-                      Double.Parse(string_y))
+                Return number_x.CompareTo(number_y)
             Else
-                Return Double.Parse(string_y).CompareTo( _
-                      Double.Parse(string_x))
+                Return number_y.CompareTo(number_x)
             End If
         ElseIf (DateFields(m_ColumnNumber)) Then
             Try

@@ -76,6 +76,8 @@ Module Module1
                         MsgBox("Failed to connect to AppXtender Server. Description = " & ex.Message)
 
                     End Try
+                Else
+                    MsgBox("Failed to connect to AppXtender Server. Description = " & wex.Message)
                 End If
             Catch ex As Exception
                 MsgBox("Failed to connect to AppXtender Server. Description = " & ex.Message)
@@ -291,7 +293,7 @@ Module Module1
                 sw.WriteLine("AllowSavingPassword:" & AllowSavingPassword.ToString)
                 sw.WriteLine("WindowsSecurity:" & UseWindowsSecurity.ToString)
                 sw.WriteLine("Username:" & AxUsername)
-                If AllowSavingPassword Or DoAutoLogin Then sw.WriteLine("Password:" & EncryptString(AxPassword, "ENCRYPTION_KEY_PLACEHOLDER"))
+                If AllowSavingPassword And (DoSavePassword Or AllowAutoLogin) Or DoAutoLogin Then sw.WriteLine("Password:" & EncryptString(AxPassword, "ENCRYPTION_KEY_PLACEHOLDER"))
                 sw.Flush()
 
                 sw.Close()

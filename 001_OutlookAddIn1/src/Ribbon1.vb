@@ -9,8 +9,9 @@ Public Class Ribbon1
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As Microsoft.Office.Tools.Ribbon.RibbonControlEventArgs) Handles Button3.Click
 
-        Dim aboutBox As New AboutBox1
-        aboutBox.ShowDialog()
+        Using aboutBox As New AboutBox1
+            aboutBox.ShowDialog()
+        End Using
 
     End Sub
 

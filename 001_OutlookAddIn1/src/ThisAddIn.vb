@@ -238,8 +238,9 @@ Partial Public Class ThisAddIn
                 settingsfile.WriteLine("AllowSavingPassword:" & AllowSavingPassword.ToString)
                 settingsfile.WriteLine("WindowsSecurity:" & UseWindowsSecurity.ToString)
                 settingsfile.WriteLine("Username:" & AxUsername)
-                ' Without either option the Password line is left out of the file entirely.
-                If AllowSavingPassword Or DoAutoLogin Then
+                ' The password is kept where the user chose to save it, where auto-login uses it,
+                ' or where the user chose auto-login; otherwise the Password line is left out.
+                If AllowSavingPassword And (DoSavePassword Or AllowAutoLogin) Or DoAutoLogin Then
                     settingsfile.WriteLine("Password:" & EncryptString(AxPassword, "ENCRYPTION_KEY_PLACEHOLDER"))
                 End If
                 settingsfile.Flush()
@@ -324,7 +325,7 @@ Partial Public Class ThisAddIn
                                 settingsfile.WriteLine("AllowSavingPassword:" & AllowSavingPassword.ToString)
                                 settingsfile.WriteLine("WindowsSecurity:" & UseWindowsSecurity.ToString)
                                 settingsfile.WriteLine("Username:" & AxUsername)
-                                If AllowSavingPassword Or DoAutoLogin Then
+                                If AllowSavingPassword And (DoSavePassword Or AllowAutoLogin) Or DoAutoLogin Then
                                     settingsfile.WriteLine("Password:" & EncryptString(AxPassword, "ENCRYPTION_KEY_PLACEHOLDER"))
                                 End If
                                 settingsfile.Flush()

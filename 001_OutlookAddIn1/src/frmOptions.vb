@@ -133,12 +133,12 @@ Public Class frmOptions
             If oFileBrowse.ShowDialog = _
             System.Windows.Forms.DialogResult.OK Then
                 Try
-                    ' The chosen file replaces config.ini in the install folder before it is
-                    ' parsed. A file that fails to parse has still overwritten config.ini.
+                    ' The chosen file is parsed first and replaces config.ini in the install
+                    ' folder only then, so a file that fails to parse leaves config.ini as it was.
+                    LoadSettings(oFileBrowse.FileName)
+
+
                     System.IO.File.Copy(oFileBrowse.FileName, My.Application.Info.DirectoryPath.TrimEnd("\") + "\config.ini", True)
-
-
-                    LoadSettings(My.Application.Info.DirectoryPath.TrimEnd("\") + "\config.ini")
 
                     'Update Screen
                     txtWxUrl.Text = WxURL
@@ -202,7 +202,7 @@ Public Class frmOptions
                 End With
                 If oSaveFile.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Try
-                        System.IO.File.Copy(My.Application.Info.DirectoryPath.TrimEnd("\") + "\config.ini", oSaveFile.FileName)
+                        System.IO.File.Copy(My.Application.Info.DirectoryPath.TrimEnd("\") + "\config.ini", oSaveFile.FileName, True)
                         MsgBox("A copy of the configuration has been exported.")
                     Catch ex As Exception
                         MsgBox("Failed to export settings. Description = " & ex.Message)

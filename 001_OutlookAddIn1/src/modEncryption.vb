@@ -215,22 +215,22 @@ Module modEncryption
         Dim intCount As Integer
         Dim intValue As Short
 
-        Randomize(Now.ToOADate)
-
         If KeyFormat = "" Then
             If KeyType = 0 Then
                 strPass = ""
                 For intCount = 1 To Length
-                    intValue = Int(Rnd() * 36) - 1
+                    intValue = Int(RandomFraction() * 36)
                     If intValue >= 0 And intValue < 10 Then
                         strPass = strPass & Format(intValue, "0")
                     ElseIf intValue < 37 Then
                         If UpperAndLowercase Then
-                            If Int(Rnd() * 2) = 1 Then
+                            If Int(RandomFraction() * 2) = 1 Then
                                 strPass = strPass & Chr(Asc("7") + intValue)
                             Else
                                 strPass = strPass & Chr(Asc("W") + intValue)
                             End If
+                        Else
+                            strPass = strPass & Chr(Asc("7") + intValue)
                         End If
                     End If
                 Next intCount
@@ -243,15 +243,15 @@ Module modEncryption
                 strChar = Mid(KeyFormat, intCount, 1)
                 Select Case strChar
                     Case "N" '0-9
-                        intValue = Int(Rnd() * 10) - 1
+                        intValue = Int(RandomFraction() * 10)
                         If intValue >= 0 And intValue < 10 Then
                             strPass = strPass & Format(intValue, "0")
                         End If
                     Case "A" 'A-Z, a-z
-                        intValue = Int(Rnd() * 27) - 1
+                        intValue = Int(RandomFraction() * 26)
                         If intValue >= 0 And intValue < 27 Then
                             If UpperAndLowercase Then
-                                If Int(Rnd() * 2) = 1 Then
+                                If Int(RandomFraction() * 2) = 1 Then
                                     strPass = strPass & Chr(Asc("A") + intValue)
                                 Else
                                     strPass = strPass & Chr(Asc("a") + intValue)
@@ -261,12 +261,12 @@ Module modEncryption
                             End If
                         End If
                     Case "?" '0-9, letters
-                        intValue = Int(Rnd() * 36) - 1
+                        intValue = Int(RandomFraction() * 36)
                         If intValue >= 0 And intValue < 10 Then
                             strPass = strPass & Format(intValue, "0")
                         ElseIf intValue < 37 Then
                             If UpperAndLowercase Then
-                                If Int(Rnd() * 2) = 1 Then
+                                If Int(RandomFraction() * 2) = 1 Then
                                     strPass = strPass & Chr(Asc("7") + intValue)
                                 Else
                                     strPass = strPass & Chr(Asc("W") + intValue)
@@ -276,16 +276,16 @@ Module modEncryption
                             End If
                         End If
                     Case "~" '32-45
-                        intValue = Int(Rnd() * 14) + 32
+                        intValue = Int(RandomFraction() * 14) + 32
                         strPass = strPass & Chr(intValue)
                     Case "^" '127-252
-                        intValue = Int(Rnd() * 126) + 127
+                        intValue = Int(RandomFraction() * 126) + 127
                         strPass = strPass & Chr(intValue)
                     Case "*" 'Common
-                        If Int(Rnd() * 3) = 1 Then
-                            intValue = Int(Rnd() * 221) + 32
+                        If Int(RandomFraction() * 3) = 1 Then
+                            intValue = Int(RandomFraction() * 221) + 32
                         Else
-                            intValue = Int(Rnd() * 74) + 48
+                            intValue = Int(RandomFraction() * 74) + 48
                         End If
                         strPass = strPass & Chr(intValue)
                     Case Else
@@ -294,6 +294,23 @@ Module modEncryption
             Next intCount
             CreateKey = strPass
         End If
+    End Function
+
+    '#################################################################################
+    ' NAME:         RandomFraction
+    '
+    ' TYPE:         Private Function
+    '
+    ' REMARKS:      A random number from 0 up to, not including, 1, as Rnd gives, but
+    '               drawn from the system's cryptographic generator, so that the keys
+    '               CreateKey makes can't be foretold.
+    '#################################################################################
+    Private Function RandomFraction() As Double
+        Dim bytes(3) As Byte
+        Using generator As New System.Security.Cryptography.RNGCryptoServiceProvider
+            generator.GetBytes(bytes)
+        End Using
+        Return BitConverter.ToUInt32(bytes, 0) / 4294967296.0
     End Function
 
     '#################################################################################

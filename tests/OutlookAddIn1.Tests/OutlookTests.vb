@@ -124,8 +124,11 @@ Public Class OutlookTests
     Public Sub LoginButtonLogsInListingTheApplicationsAndLogsOut()
         Dim panel As UserControl1 = OpenPanel()
         Dim dataSources As String() = Nothing
+        AllowSavingPassword = True
         outlook.Click(panel.ToolStrip1.Items, "Log in/out", Sub(dialog) dataSources = LogInAs(dialog, "secret"))
+        AllowSavingPassword = False
         Assert.Equal({"Main", "Archive"}, dataSources)
+        Assert.DoesNotContain(IO.File.ReadAllLines(ConfigFile), Function(line) line.StartsWith("Password:"))
         Assert.Equal({"Invoices", "Contracts"}, ApplicationsIn(panel))
         Assert.True(ThisAddIn.IsLoggedIn)
 
@@ -214,6 +217,11 @@ Public Class OutlookTests
         Assert.Equal({102, 104, 101, 105, 103}, sort(1))
         Assert.Equal({103, 105, 101, 104, 102}, sort(1))
         Assert.Equal({102, 105, 103, 104, 101}, sort(2))
+
+        panel = PanelWith("Contracts")
+        Fill(panel)
+        Search(panel)
+        Assert.Equal({203, 202, 201}, sort(1))
     End Sub
 
     <Fact>
@@ -417,12 +425,14 @@ Public Class OutlookTests
         Assert.Equal("Archive", AxDatasource)
 
         IO.File.WriteAllLines(file, {"WxURL:" & outlook.Url, "LoggingLevel:high"})
+        Dim saved As String = IO.File.ReadAllText(ConfigFile)
         Dim message As String = Nothing
         Settings(Sub(options)
                      options.cmdImport.PerformClick()
                      options.Cancel_Button.PerformClick()
                  End Sub, Sub(dialog) OutlookSession.ChooseFile(dialog, file), Sub(box) message = OutlookSession.Dismiss(box))
         Assert.StartsWith("Failed to import settings. Error = ", message)
+        Assert.Equal(saved, IO.File.ReadAllText(ConfigFile))
     End Sub
 
     <Fact>
@@ -444,6 +454,16 @@ Public Class OutlookTests
                      options.cmdExport.PerformClick()
                      options.Cancel_Button.PerformClick()
                  End Sub, Sub(dialog) OutlookSession.ChooseFile(dialog, target), Sub(box) message = OutlookSession.Dismiss(box))
+        Assert.Equal("A copy of the configuration has been exported.", message)
+        Assert.Equal(IO.File.ReadAllText(ConfigFile), IO.File.ReadAllText(target))
+
+        IO.File.WriteAllText(target, "")
+        Settings(Sub(options)
+                     options.cmdExport.PerformClick()
+                     options.Cancel_Button.PerformClick()
+                 End Sub, Sub(dialog) OutlookSession.ChooseFile(dialog, target),
+                 Sub(box) box.Controls.OfType(Of Button).Single(Function(button) button.Text = "OK").PerformClick(),
+                 Sub(box) message = OutlookSession.Dismiss(box))
         Assert.Equal("A copy of the configuration has been exported.", message)
         Assert.Equal(IO.File.ReadAllText(ConfigFile), IO.File.ReadAllText(target))
     End Sub
