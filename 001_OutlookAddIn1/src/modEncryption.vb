@@ -305,11 +305,11 @@ Module modEncryption
     '               drawn from the system's cryptographic generator, so that the keys
     '               CreateKey makes can't be foretold.
     '#################################################################################
+    Private ReadOnly Generator As New System.Security.Cryptography.RNGCryptoServiceProvider
+
     Private Function RandomFraction() As Double
         Dim bytes(3) As Byte
-        Using generator As New System.Security.Cryptography.RNGCryptoServiceProvider
-            generator.GetBytes(bytes)
-        End Using
+        Generator.GetBytes(bytes)
         Return BitConverter.ToUInt32(bytes, 0) / 4294967296.0
     End Function
 
