@@ -130,9 +130,8 @@ Class ListViewComparer
     Private Function GetValue(ByVal inString As String, Optional ByVal UseSymbols As Boolean = False) As Double
         Dim retStr As String = ""
         Dim c As Integer
-        Dim x As Integer = 1
-        Dim L As Integer = inString.Length
-        For x = x To L
+        Dim x As Integer
+        For x = 1 To inString.Length
             c = Asc(Mid$(inString, x, 1))
             If c >= 48 And c <= 57 Or c = 46 Then
                 retStr &= Chr(c)

@@ -31,7 +31,7 @@ Module Module1
     Friend LastDocPosition As Microsoft.Office.Core.MsoCTPDockPosition = Microsoft.Office.Core.MsoCTPDockPosition.msoCTPDockPositionBottom
     Friend LastDocWidth, LastDocHeight As Integer
 
-    Public LoggingLevel As Integer = 1
+    Public LoggingLevel As Integer = EventLogLevel.Standard
 
     Friend Sub ConnectToWX()
         If WxWebService Is Nothing Then

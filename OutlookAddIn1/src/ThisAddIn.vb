@@ -7,7 +7,7 @@ Partial Public Class ThisAddIn
     Private newMenuBar As Microsoft.Office.Core.CommandBarPopup
     Private buttonShowPanel As Microsoft.Office.Core.CommandBarButton
     Private buttonShowSettings As Microsoft.Office.Core.CommandBarButton
-    Private buttonShowOptions As Microsoft.Office.Core.CommandBarButton
+    Private buttonShowAbout As Microsoft.Office.Core.CommandBarButton
     ''' <summary>
     ''' Passed to the web service with each call and cleared after Logout on quit.
     ''' </summary>
@@ -55,7 +55,7 @@ Partial Public Class ThisAddIn
     ''' </summary>
     Private Sub ThisAddIn_Startup(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Startup
         LogItem("Starting Outlook Addin.", EventLogLevel.Debugging)
-        Dim settingsPath As String = My.Application.Info.DirectoryPath.TrimEnd(CChar("\")) & "\config.ini"
+        Dim settingsPath As String = My.Application.Info.DirectoryPath.TrimEnd("\"c) & "\config.ini"
         If System.IO.File.Exists(settingsPath) Then
             Try
                 LoadSettings(settingsPath)
@@ -71,7 +71,7 @@ Partial Public Class ThisAddIn
         newMenuBar.Caption = "ApplicationXtender"
         buttonShowPanel = AddMenuButton("Search Panel", "im_showpanel")
         buttonShowSettings = AddMenuButton("Settings", "im_showsettings")
-        buttonShowOptions = AddMenuButton("About", "im_showabout")
+        buttonShowAbout = AddMenuButton("About", "im_showabout")
         inspectors = Me.Application.Inspectors
         AddHandler inspectors.NewInspector, AddressOf Inspectors_NewInspector
         AddHandler CType(Me.Application, Microsoft.Office.Interop.Outlook.ApplicationEvents_11_Event).Quit, AddressOf Application_Quit
@@ -158,8 +158,6 @@ Partial Public Class ThisAddIn
     ''' </summary>
     Friend Sub LoadApplicationList(ByVal panel As UserControl1)
         If IsWindowsSecurity OrElse IsLoggedIn Then
-            Dim o As Object
-            Dim strTemp As String
             Dim i As Integer
             LogItem("   - Getting AX applications.", EventLogLevel.Debugging)
             panel.tbLogin.Image = My.Resources.key_delete
@@ -175,11 +173,8 @@ Partial Public Class ThisAddIn
                 panel.txtApp.Items.Clear()
                 panel.AppNamesToID.Clear()
                 ' This empty instance only supplies the target type for FromXml.
-                o = New XtenderSolutions.Services.TransferObjects.AxApplicationArray
-                strTemp = WxWebService.GetApplicationList(WxSessionKey, AxDatasource)
-                o = XtenderSolutions.Services.TransferObjects.SerializerHelper.FromXml(strTemp, o.GetType)
-                Dim xapp As XtenderSolutions.Services.TransferObjects.AxApplicationArray
-                xapp = CType(o, XtenderSolutions.Services.TransferObjects.AxApplicationArray)
+                Dim xapp As New XtenderSolutions.Services.TransferObjects.AxApplicationArray
+                xapp = XtenderSolutions.Services.TransferObjects.SerializerHelper.FromXml(WxWebService.GetApplicationList(WxSessionKey, AxDatasource), xapp.GetType)
                 LogItem("   - " & xapp.Items.Count.ToString & " applications found", EventLogLevel.Debugging)
                 For i = 0 To xapp.Items.Count - 1
                     Dim xap As XtenderSolutions.Services.TransferObjects.AxApplication = CType(xapp.Items.Item(i), XtenderSolutions.Services.TransferObjects.AxApplication)
@@ -222,7 +217,7 @@ Partial Public Class ThisAddIn
     Private Sub SaveSettings()
         Try
             ' TrimEnd stops a doubled backslash when the directory path already ends with one.
-            Using settingsfile As New System.IO.StreamWriter(My.Application.Info.DirectoryPath.TrimEnd(CChar("\")) & "\config.ini", False)
+            Using settingsfile As New System.IO.StreamWriter(My.Application.Info.DirectoryPath.TrimEnd("\"c) & "\config.ini", False)
                 settingsfile.WriteLine("WxURL:" & WxURL)
                 settingsfile.WriteLine("DocumentViewMode:" & DocumentViewMode.ToString)
                 settingsfile.WriteLine("DataSource:" & AxDatasource)
@@ -309,7 +304,7 @@ Partial Public Class ThisAddIn
                         Try
                             ' Same key list and format as SaveSettings; the two writers must
                             ' change together.
-                            Using settingsfile As New System.IO.StreamWriter(My.Application.Info.DirectoryPath.TrimEnd(CChar("\")) & "\config.ini", False)
+                            Using settingsfile As New System.IO.StreamWriter(My.Application.Info.DirectoryPath.TrimEnd("\"c) & "\config.ini", False)
                                 settingsfile.WriteLine("WxURL:" & WxURL)
                                 settingsfile.WriteLine("DocumentViewMode:" & DocumentViewMode.ToString)
                                 settingsfile.WriteLine("DataSource:" & AxDatasource)

@@ -149,8 +149,8 @@ Public Class frmOptions
                     optAutoLogin.Checked = AllowAutoLogin
                     optEnableAuditing.Checked = EnableAuditing
                     optForceWindowsLogin.Checked = UseWindowsSecurity
-                    ' Only logging level 2 maps to verbose logging. Any other level unchecks it.
-                    If LoggingLevel = 2 Then
+                    ' Only the Debugging level maps to verbose logging. Any other level unchecks it.
+                    If LoggingLevel = EventLogLevel.Debugging Then
                         optDebugLogging.Checked = True
                     Else
                         optDebugLogging.Checked = False

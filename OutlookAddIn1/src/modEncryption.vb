@@ -3,20 +3,20 @@ Module modEncryption
         If Code = "" Then
             Code = "DEFAULT_KEY_PLACEHOLDER"
         End If
-        Dim result, key As Short, retStr As String
+        Dim Position, key As Short, retStr As String
         Dim Length As Short
         retStr = ""
-        result = 1
+        Position = 1
         Length = Len(datastring)
 
-        While result <= Length
+        While Position <= Length
             ' Next key value,
             ' key stays in bounds of Code
-            key = result Mod Len(Code) + 1
+            key = Position Mod Len(Code) + 1
 
             ' use Xor technique to translate character
-            retStr = retStr & Chr(Asc(Mid(datastring, result, 1)) Xor Asc(Mid(Code, key, 1)))
-            result = result + 1
+            retStr = retStr & Chr(Asc(Mid(datastring, Position, 1)) Xor Asc(Mid(Code, key, 1)))
+            Position = Position + 1
         End While
 
         XOR_Translate = retStr
@@ -407,7 +407,7 @@ Module modEncryption
     End Function
 
     Public Function HexToStr(ByRef Incoming As String) As String
-        Dim dblPos, incr, length As Short
+        Dim Position, length As Short
         Dim strHex As String
         Dim ch As Char
 
@@ -417,33 +417,31 @@ Module modEncryption
 
         If length = 0 Then Return ""
 
-        dblPos = 1
-        For incr = 1 To length Step 2
-            strHex = Mid(Incoming, dblPos, 2)
+        For Position = 1 To length Step 2
+            strHex = Mid(Incoming, Position, 2)
             ch = Chr(Val("&H" & strHex))
             HexToStr = HexToStr & ch
-            dblPos = dblPos + 2
-        Next incr
+        Next Position
     End Function
 
     Public Function StrToHex(ByRef Incoming As String) As String
 
         Dim length As Short
-        Dim dblPos As Short
+        Dim Position As Short
         Dim strHex As String
         Dim ch As Char
 
         length = Len(Incoming)
         If length = 0 Then Return ""
 
-        For dblPos = 1 To length
-            ch = Mid(Incoming, dblPos, 1)
+        For Position = 1 To length
+            ch = Mid(Incoming, Position, 1)
             strHex = Hex(Asc(ch))
             If Len(strHex) = 1 Then
                 strHex = "0" & strHex
             End If
             StrToHex = StrToHex & strHex
-        Next dblPos
+        Next Position
     End Function
 
 End Module
